@@ -22,10 +22,12 @@ Partial Class AlarmForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Me.lblStartTime = New System.Windows.Forms.Label
         Me.lblAlarmTime = New System.Windows.Forms.Label
         Me.lblAction = New System.Windows.Forms.Label
         Me.pbProgress = New System.Windows.Forms.ProgressBar
+        Me.TimerAlarm = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
         'lblStartTime
@@ -58,6 +60,10 @@ Partial Class AlarmForm
         Me.pbProgress.Size = New System.Drawing.Size(210, 22)
         Me.pbProgress.TabIndex = 3
         '
+        'TimerAlarm
+        '
+        Me.TimerAlarm.Enabled = True
+        '
         'AlarmForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -77,5 +83,6 @@ Partial Class AlarmForm
     Friend WithEvents lblAlarmTime As System.Windows.Forms.Label
     Friend WithEvents lblAction As System.Windows.Forms.Label
     Friend WithEvents pbProgress As System.Windows.Forms.ProgressBar
+    Friend WithEvents TimerAlarm As System.Windows.Forms.Timer
 
 End Class

@@ -23,6 +23,15 @@ Public Class MainFormTests
         Return form
     End Function
 
+    ''' <summary>
+    ''' Sets an alarm as a user does: picks the action and clicks "Set New Alarm". Returns the new row.
+    ''' </summary>
+    Friend Shared Function SetAlarm(ByVal form As MainForm, ByVal action As String) As AlarmForm
+        form.DomList.Text = action
+        form.btnStartRecord.PerformClick()
+        Return form.panelAlarms.Controls(form.panelAlarms.Controls.Count - 1)
+    End Function
+
     <Fact>
     Public Sub Start_ShowsTheClockNoAlarmsAndPickerAtLeastTwoMinutesAhead()
         Using form = StartMainForm()
@@ -53,10 +62,7 @@ Public Class MainFormTests
             form.txtFilePath.Text = song
             For Each action As String In New String() {"ShutDown Computer", "Hibernate Computer", "Restart Computer",
                                                       "LogOff Computer", "Turn Off Monitor", "Play Song"}
-                form.DomList.Text = action
-                form.btnStartRecord.PerformClick()
-
-                Dim row As AlarmForm = form.panelAlarms.Controls(form.panelAlarms.Controls.Count - 1)
+                Dim row As AlarmForm = SetAlarm(form, action)
                 Assert.Equal(0, row.Top)
                 Assert.Equal(form.DateTimeNow.Value.ToString, row.lblStartTime.Text)
                 Assert.Equal(form.AlarmPiker.Value.ToString, row.lblAlarmTime.Text)
@@ -77,6 +83,80 @@ Public Class MainFormTests
             form.Width = 900
             Assert.Equal(New Drawing.Point(700, 10), form.AlarmPiker.Location)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Progress_FollowsTheTimeUpToTheMaximum()
+        Using form = StartMainForm()
+            Dim row As AlarmForm = SetAlarm(form, "Turn Off Monitor")
+            row.date1 = row.date1.AddSeconds(-60)
+            Assert.True(WaitFor(Function() row.pbProgress.Value >= 60))
+            Assert.InRange(row.pbProgress.Value, 60, 61)
+            row.date1 = row.date1.AddHours(-1)
+            Assert.True(WaitFor(Function() row.pbProgress.Value = row.pbProgress.Maximum))
+            Assert.Same(form.panelAlarms, row.Parent)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PowerActions_RunShutdownWithTheirSwitchAndLeaveThePanel()
+        'The stand-in in stubs/ must come first on PATH, so the machine's own command is never run
+        Dim found = Environment.GetEnvironmentVariable("PATH").Split(":"c).FirstOrDefault(Function(dir) IO.File.Exists(IO.Path.Combine(dir, "shutdown")))
+        Assert.True(found IsNot Nothing AndAlso IO.Path.GetFileName(found.TrimEnd("/"c)) = "stubs", "stubs/ is not first on PATH")
+
+        Dim log As String = "/tmp/alarm-clock-shutdown.log"
+        IO.File.Delete(log)
+        Using form = StartMainForm()
+            Dim switches As New List(Of String)
+            For Each action As String In New String() {"ShutDown Computer", "Hibernate Computer", "Restart Computer", "LogOff Computer"}
+                Dim row As AlarmForm = SetAlarm(form, action)
+                row.date2 = Now
+                Assert.True(WaitFor(Function() row.Parent Is Nothing))
+                Assert.True(WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Length = switches.Count + 1))
+                switches.Add(IO.File.ReadAllLines(log).Last.Split(" "c)(0))
+            Next
+            Assert.Equal(New String() {"/s", "/h", "/r", "/l"}, switches)
+            Assert.True(WaitFor(Function() form.lblNrAlarms.Text = "Nr Alarms: 0"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PlaySong_SendsTheSongsSamplesToTheSoundCard()
+        'A one-second 8 kHz, 16-bit mono wave of a known pattern
+        Dim samples(15999) As Byte
+        For i As Integer = 0 To samples.Length - 1
+            samples(i) = CByte((i * 7) Mod 256)
+        Next
+        Dim song As String = IO.Path.GetTempFileName() & ".wav"
+        Using writer As New IO.BinaryWriter(IO.File.Create(song))
+            writer.Write(Text.Encoding.ASCII.GetBytes("RIFF"))
+            writer.Write(36 + samples.Length)
+            writer.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+            writer.Write(16)
+            writer.Write(CShort(1))
+            writer.Write(CShort(1))
+            writer.Write(8000)
+            writer.Write(16000)
+            writer.Write(CShort(2))
+            writer.Write(CShort(16))
+            writer.Write(Text.Encoding.ASCII.GetBytes("data"))
+            writer.Write(samples.Length)
+            writer.Write(samples)
+        End Using
+
+        Dim card As String = "/tmp/alarm-clock-sound.raw"
+        IO.File.Delete(card)
+        Using form = StartMainForm()
+            form.txtFilePath.Text = song
+            Dim row As AlarmForm = SetAlarm(form, "Play Song")
+            row.date2 = Now
+            'Mono keeps the device open after playing, so only whole buffers reach the file before the program ends
+            Assert.True(WaitFor(Function() IO.File.Exists(card) AndAlso New IO.FileInfo(card).Length > 0))
+            Dim played As Byte() = IO.File.ReadAllBytes(card)
+            Assert.Equal(samples.Take(played.Length), played)
+            Assert.Null(row.Parent)
+        End Using
+        IO.File.Delete(song)
     End Sub
 
 End Class
