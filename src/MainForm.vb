@@ -12,7 +12,7 @@ Public Class MainForm
 
     Private Sub MainForm_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         'PositionPiker
-        AlarmPiker.Location = New Point(Val(Me.Size.Width - 200), 10)
+        AlarmPiker.Location = New Point(Me.Size.Width - 200, 10)
         ' The picker sits over the top tool strip, so it has to be brought to the front or the
         ' strip would be drawn over it.
         AlarmPiker.BringToFront()
@@ -147,7 +147,7 @@ Public Class MainForm
         ' Both times are converted to UTC, so a daylight saving change between now and the alarm
         ' does not skew the span. An alarm 10 minutes ahead gives a Maximum of 600.
         Dim RemaningTime As TimeSpan = AlarmPiker.Value.ToUniversalTime - DateTimeNow.Value.ToUniversalTime
-        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds.ToString
+        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds
         FormAlarm.pbProgress.Value = 0
 
         'Alarm Action
@@ -185,7 +185,7 @@ Public Class MainForm
         'Set Progress bar
         FormAlarm.pbProgress.Minimum = 0
         Dim RemaningTime As TimeSpan = AlarmPiker.Value.ToUniversalTime - DateTimeNow.Value.ToUniversalTime
-        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds.ToString
+        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds
         FormAlarm.pbProgress.Value = 0
 
         'Alarm Action
@@ -221,7 +221,7 @@ Public Class MainForm
         'Set Progress bar
         FormAlarm.pbProgress.Minimum = 0
         Dim RemaningTime As TimeSpan = AlarmPiker.Value.ToUniversalTime - DateTimeNow.Value.ToUniversalTime
-        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds.ToString
+        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds
         FormAlarm.pbProgress.Value = 0
 
         'Alarm Action
@@ -257,7 +257,7 @@ Public Class MainForm
         'Set Progress bar
         FormAlarm.pbProgress.Minimum = 0
         Dim RemaningTime As TimeSpan = AlarmPiker.Value.ToUniversalTime - DateTimeNow.Value.ToUniversalTime
-        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds.ToString
+        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds
         FormAlarm.pbProgress.Value = 0
 
         'Alarm Action
@@ -293,7 +293,7 @@ Public Class MainForm
         'Set Progress bar
         FormAlarm.pbProgress.Minimum = 0
         Dim RemaningTime As TimeSpan = AlarmPiker.Value.ToUniversalTime - DateTimeNow.Value.ToUniversalTime
-        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds.ToString
+        FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds
         FormAlarm.pbProgress.Value = 0
 
         'Alarm Action
@@ -335,7 +335,7 @@ Public Class MainForm
             'Set Progress bar
             FormAlarm.pbProgress.Minimum = 0
             Dim RemaningTime As TimeSpan = AlarmPiker.Value.ToUniversalTime - DateTimeNow.Value.ToUniversalTime
-            FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds.ToString
+            FormAlarm.pbProgress.Maximum = RemaningTime.TotalSeconds
             FormAlarm.pbProgress.Value = 0
 
             'Alarm Action
